@@ -41,7 +41,7 @@ Public Class Form1Tests
 
     <Fact()> _
     Public Sub ListHoldsTopMostItemOverSampleEnum()
-        Dim texts As New List(Of String)
+        Dim texts As New System.Collections.Generic.List(Of String)
         For Each item As Object In form.ComboBox1.Items
             texts.Add(form.ComboBox1.GetItemText(item))
         Next
